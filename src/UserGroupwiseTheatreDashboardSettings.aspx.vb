@@ -35,7 +35,7 @@ Public Class Theatre_UserGroupwiseTheatreDashboardSettings
                 "COALESCE(S.CHARTTYPE, C.CHARTTYPE) AS CHARTTYPE, COALESCE(S.DIMENSION, C.DIMENSION) AS DIMENSION, " &
                 "COALESCE(S.DISPLAYORDER, C.DISPLAYORDER) AS DISPLAYORDER, COALESCE(S.ACTIVE, C.ACTIVE) AS ACTIVE " &
                 "FROM DASHBOARDCHARTS C LEFT JOIN USERGROUPDASHBOARD S ON S.DB_CODE = C.DB_CODE AND S.UG_CODE = @p0 " &
-                "ORDER BY 7, C.DB_CODE", cmbUsers.SelectedValue)
+                "ORDER BY DISPLAYORDER, C.DB_CODE", cmbUsers.SelectedValue)
             RptDasboard.DataBind()
         End If
         For Each control As HtmlControl In New HtmlControl() {tblHeaderdiv, divDash, btnReset}

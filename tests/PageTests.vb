@@ -55,7 +55,7 @@ Public Class PageTests
         For Each id As String In {"tblHeaderdiv", "divDash", "btnReset"}
             Assert.Matches("id=""" & id & """[^>]*display:none", html)
         Next
-        For Each id As String In {"btnSave", "btnClose"}
+        For Each id As String In {"cmbUsers", "btnSave", "btnClose"}
             Assert.Contains("id=""" & id & """", html)
         Next
     End Sub

@@ -91,20 +91,13 @@ Namespace ASP
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control2() As HtmlHead
             Dim pageHead As New HtmlHead("head")
-            Dim title As HtmlTitle = Me.__BuildControl__control3()
-            Dim iconLink, styleLink, recordStyleLink, nsStyleLink, jqueryUiLink As HtmlLink
             Dim parser As IParserAccessor = pageHead
-            parser.AddParsedSubObject(title)
-            iconLink = Me.__BuildControl__control4()
-            parser.AddParsedSubObject(iconLink)
-            styleLink = Me.__BuildControl__control5()
-            parser.AddParsedSubObject(styleLink)
-            recordStyleLink = Me.__BuildControl__control6()
-            parser.AddParsedSubObject(recordStyleLink)
-            nsStyleLink = Me.__BuildControl__control7()
-            parser.AddParsedSubObject(nsStyleLink)
-            jqueryUiLink = Me.__BuildControl__control8()
-            parser.AddParsedSubObject(jqueryUiLink)
+            parser.AddParsedSubObject(Me.__BuildControl__control3())
+            parser.AddParsedSubObject(Me.__BuildControl__control4())
+            parser.AddParsedSubObject(Me.__BuildControl__control5())
+            parser.AddParsedSubObject(Me.__BuildControl__control6())
+            parser.AddParsedSubObject(Me.__BuildControl__control7())
+            parser.AddParsedSubObject(Me.__BuildControl__control8())
             parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(0, 8039, True))
             Return pageHead
         End Function
@@ -243,14 +236,10 @@ Namespace ASP
             typeSelect.TemplateControl = Me
             typeSelect.ID = "cmbType"
             CType(typeSelect, IAttributeAccessor).SetAttribute("style", "width:50%;")
-            Dim columnItem As ListItem = Me.__BuildControl__control16()
-            Dim pieItem, doughnutItem As ListItem
             Dim parser As IParserAccessor = typeSelect
-            parser.AddParsedSubObject(columnItem)
-            pieItem = Me.__BuildControl__control17()
-            parser.AddParsedSubObject(pieItem)
-            doughnutItem = Me.__BuildControl__control18()
-            parser.AddParsedSubObject(doughnutItem)
+            parser.AddParsedSubObject(Me.__BuildControl__control16())
+            parser.AddParsedSubObject(Me.__BuildControl__control17())
+            parser.AddParsedSubObject(Me.__BuildControl__control18())
             Return typeSelect
         End Function
 
@@ -275,12 +264,9 @@ Namespace ASP
             Dim dimensionSelect As New HtmlSelect()
             dimensionSelect.TemplateControl = Me
             dimensionSelect.ID = "cmbDimension"
-            Dim item2D As ListItem = Me.__BuildControl__control20()
-            Dim item3D As ListItem
             Dim parser As IParserAccessor = dimensionSelect
-            parser.AddParsedSubObject(item2D)
-            item3D = Me.__BuildControl__control21()
-            parser.AddParsedSubObject(item3D)
+            parser.AddParsedSubObject(Me.__BuildControl__control20())
+            parser.AddParsedSubObject(Me.__BuildControl__control21())
             Return dimensionSelect
         End Function
 
@@ -313,13 +299,12 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Sub __BuildControl__control11(ByVal __ctrl As Control)
-            Dim literal As DataBoundLiteralControl = Me.__BuildControl__control12()
             Dim slnoHidden, uniqueIdHidden As HtmlInputHidden
             Dim typeSelect, dimensionSelect As HtmlSelect
             Dim orderText As HtmlInputText
             Dim activeCheck As HtmlInputCheckBox
             Dim parser As IParserAccessor = __ctrl
-            parser.AddParsedSubObject(literal)
+            parser.AddParsedSubObject(Me.__BuildControl__control12())
             slnoHidden = Me.__BuildControl__control13()
             parser.AddParsedSubObject(slnoHidden)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                                "))

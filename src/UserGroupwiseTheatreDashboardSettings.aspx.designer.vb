@@ -118,7 +118,7 @@ Namespace ASP
             list.ApplyStyleSheetSkin(Me)
             list.AutoPostBack = True
             list.ID = "cmbUsers"
-            list.TabIndex = CShort(1)
+            list.TabIndex = 1
             Return list
         End Function
 
